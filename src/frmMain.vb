@@ -256,7 +256,7 @@ Public Class frmMain
 
             ' The number is the file name without folder or extension. For ...\01234.rpls,
             ' LastIndexOf gives 0-based positions, so +2 makes Mid start at the 1-based index just
-            ' after the backslash.
+            ' after the last directory separator ("\" on Windows, "/" under Mono on Linux).
             fs = New FileStream(rpls_files(j), FileMode.Open, FileAccess.Read)
             ' Every field below comes from fixed offsets in this buffer. Date bytes 50–56 and
             ' duration bytes 57–59 are printed as two hex digits each, so bytes 0x01 0x30 0x00
@@ -270,9 +270,9 @@ Public Class frmMain
 
             'playlist番号
             playlists(j).number = Mid(rpls_files(j), _
-                                      rpls_files(j).LastIndexOf("\") + 2, _
+                                      rpls_files(j).LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 2, _
                                                         rpls_files(j).LastIndexOf(".") - _
-                                                        rpls_files(j).LastIndexOf("\") - 1)
+                                                        rpls_files(j).LastIndexOf(System.IO.Path.DirectorySeparatorChar) - 1)
 
             '録画日時 YYYY/MM/DD hh:mm:ss
             playlists(j).record_date = rpls_buf(50).ToString("X2") & _
