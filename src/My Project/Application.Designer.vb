@@ -1,6 +1,5 @@
 Namespace My
 
-    'NOTE: This file is auto-generated; do not modify it directly.
     Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
