@@ -135,13 +135,13 @@ Public Class frmMain
         Else
             DataGridView1.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         End If
-        ' When the grid yields no clipboard content, the text selected in the cell editor is
-        ' copied instead.
+        ' When the grid yields no clipboard content, the text selected in the cell editor, if a
+        ' cell is being edited, is copied instead.
         Dim cbd As DataObject = DataGridView1.GetClipboardContent()
         If IsNothing(cbd) = False Then
             Clipboard.SetDataObject(cbd)
             tsslMain.Text = "クリップボードにコピーしました。"
-        Else
+        ElseIf IsNothing(DataGridView1.EditingControl) = False Then
             Dim tbox As TextBox = CType(DataGridView1.EditingControl, TextBox)
             Clipboard.SetDataObject(tbox.SelectedText)
             tsslMain.Text = "クリップボードにコピーしました。"
@@ -484,6 +484,11 @@ catch_error:
 
 catch_error:
         tsslMain.Text = "エラーが発生しました。 :" & Err.Description
+        ' Close releases the file even when it fails again on the rows left unwritten; that error
+        ' is ignored.
+        On Error GoTo -1
+        On Error Resume Next
+        sw.Close()
 
     End Sub
 

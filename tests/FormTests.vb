@@ -121,6 +121,11 @@ Public Class FormTests
 
     <Fact>
     Public Sub CopyPutsTheSelectedCellsOnTheClipboard()
+        ' With nothing to copy and no cell being edited, the context menu's Copy does nothing.
+        Dim status As String = main.tsslMain.Text
+        main.コピーCToolStripMenuItem1.PerformClick()
+        Assert.Equal(status, main.tsslMain.Text)
+
         Drop(dir)
         main.DataGridView1.SelectAll()
         main.コピーCToolStripMenuItem.PerformClick()
