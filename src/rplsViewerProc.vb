@@ -232,15 +232,15 @@ Module rplsViewerProc
                                             ' Maps a kana byte to a two-byte code in the 0x24 row
                                             ' (hiragana) or the 0x25 row (katakana). For example,
                                             ' byte 0x22 gives 0xA400 + 0x22 - 0x8000 = 0x2422.
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode(&HA400 + ba(start_pos + i) - &H8000)))
+                                            rtn_string += ChrW(cm.JIStoUnicode(&HA400 + ba(start_pos + i) - &H8000))
                                         Case "KATAKANA"
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode(&HA500 + ba(start_pos + i) - &H8000)))
+                                            rtn_string += ChrW(cm.JIStoUnicode(&HA500 + ba(start_pos + i) - &H8000))
                                         Case "JIS"
                                             ' Two-byte sets read this byte and the next one as a
                                             ' single code. i += 1 consumes the second byte. For
                                             ' example, 0x30 0x21 gives 0x3021.
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode((ba(start_pos + i) * &H100) + _
-                                                                                    ba(start_pos + i + 1))))
+                                            rtn_string += ChrW(cm.JIStoUnicode((ba(start_pos + i) * &H100) + _
+                                                                               ba(start_pos + i + 1)))
                                             i += 1
                                         Case "ARIB"
                                             rtn_string += cm.ARIBgaiji((ba(start_pos + i) * &H100) + _
@@ -289,12 +289,12 @@ Module rplsViewerProc
                                         Case "HIRAGANA"
                                             ' For example, byte 0xA2 gives 0xA400 + 0xA2 - 0x8080
                                             ' = 0x2422, the same code as GL byte 0x22.
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode(&HA400 + ba(start_pos + i) - &H8080)))
+                                            rtn_string += ChrW(cm.JIStoUnicode(&HA400 + ba(start_pos + i) - &H8080))
                                         Case "KATAKANA"
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode(&HA500 + ba(start_pos + i) - &H8080)))
+                                            rtn_string += ChrW(cm.JIStoUnicode(&HA500 + ba(start_pos + i) - &H8080))
                                         Case "JIS"
-                                            rtn_string += ChrW(CInt(cm.JIStoUnicode((ba(start_pos + i) * &H100) + _
-                                                                                    ba(start_pos + i + 1) - &H8080)))
+                                            rtn_string += ChrW(cm.JIStoUnicode((ba(start_pos + i) * &H100) + _
+                                                                               ba(start_pos + i + 1) - &H8080))
                                             i += 1
                                         Case "ARIB"
                                             rtn_string += cm.ARIBgaiji((ba(start_pos + i) * &H100) + _
