@@ -365,7 +365,6 @@ catch_error:
     Private Function GetInfoFile(ByVal path As String) As String()
 
         Dim sysfile() As String
-        Dim result(0) As String
 
         'info.bdavを検索する。
         '1)フォルダ内にあるならそれを拾う
