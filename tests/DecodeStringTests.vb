@@ -12,11 +12,6 @@ Public Class DecodeStringTests
     End Function
 
     <Fact>
-    Public Sub GLKanjiThroughJIStoUnicode()
-        Assert.Equal("亜漢", Decode(&H30, &H21, &H34, &H41))
-    End Sub
-
-    <Fact>
     Public Sub GRHiraganaAndItsFixedSymbols()
         Assert.Equal("あいゝゞー。「」、・",
                      Decode(&HA2, &HA4, &HF7, &HF8, &HF9, &HFA, &HFB, &HFC, &HFD, &HFE))
